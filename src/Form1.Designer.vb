@@ -133,7 +133,7 @@ Partial Class Form1
         'HostsBindingSource
         '
         Me.HostsBindingSource.DataMember = "hosts"
-        Me.HostsBindingSource.DataSource = Me.DataSet1BindingSource
+        Me.HostsBindingSource.DataSource = Me.DataSet1
         '
         'DataSet1BindingSource
         '

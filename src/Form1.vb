@@ -42,6 +42,8 @@ Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
 
+        If mXmlFilePath IsNot Nothing Then Return ' Mono raises Load again when ShowInTaskbar recreates the window
+
         nextPing.Text = ""
 
         pingMonsterVer = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "v"
@@ -86,7 +88,9 @@ Public Class Form1
 
         If My.Computer.FileSystem.FileExists(mXmlFilePath) Then
 
+            DataGridView1.AllowUserToAddRows = False ' Mono: keeps the grid in step while the bound table fills
             DataSet1.ReadXml(mXmlFilePath)
+            DataGridView1.AllowUserToAddRows = True
 
         End If
 
@@ -438,7 +442,6 @@ Public Class Form1
 
             Timer1.Enabled = False
 
-            DataGridView1.Sort(DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
             TextBox1.Visible = False
             cfgPanel.Visible = True
             Button1.Text = "Back"
@@ -463,6 +466,8 @@ Public Class Form1
 
             'reload
             Validate() ' commit grid
+            HostsBindingSource.EndEdit() ' Mono: Validate() commits nothing
+            For Each blankRow In DataSet1.Tables(0).Select("host IS NULL") : blankRow.Delete() : Next ' Mono: the grid commits a blank row beside a typed one
             DataSet1.WriteXml(mXmlFilePath)
 
             INDEX = 0
@@ -586,11 +591,11 @@ Public Class Form1
 
     End Sub
 
-    Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
+    Private Sub DataGridView1_CellDoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
 
 
         If DataGridView1.SelectedRows.Count > 0 Then
-            DataGridView1.Rows.RemoveAt(DataGridView1.SelectedRows(0).Index)
+            HostsBindingSource.RemoveAt(DataGridView1.SelectedRows(0).Index)
         End If
 
 
@@ -659,6 +664,8 @@ Public Class Form1
     Private Sub ToolStripMenuExit_Click(sender As Object, e As EventArgs) Handles ToolStripMenuExit.Click
 
         finish()
+
+        NotifyIcon1.Visible = False ' Mono: a tray icon still shown at End throws in its finalizer
 
         End
 
