@@ -81,4 +81,113 @@ Public Class Form1Tests
         Assert.Equal({"nohost.invalid", "nohost.invalid"}, http.Hosts)
     End Sub
 
+    <Fact>
+    Public Sub TheViewIsClearedAfter500Lines()
+        Dim f = Start(Settings("127.0.0.1"))
+        f.TextBox1.AppendText("old line" & vbNewLine)
+        GetType(Form1).GetField("LINES", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, 500)
+        f.check()
+        Assert.DoesNotContain("old line", f.TextBox1.Text)
+        Assert.Contains("ping 127.0.0.1", f.TextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub StopHaltsTheCycleAndStartResumesIt()
+        Dim f = Start(Settings("127.0.0.1|loopback"))
+        f.Button2.PerformClick()
+        Assert.False(f.Timer1.Enabled)
+        Assert.False(f.nextPing.Visible)
+        Assert.False(Pump(2.5, Function() f.TextBox1.Text <> ""))
+        f.Button2.PerformClick()
+        Assert.True(Pump(10, Function() f.TextBox1.Text.Contains("ping 127.0.0.1 (loopback)  -  reply")))
+    End Sub
+
+    <Fact>
+    Public Sub ConfigBackSavesTheEditedPoolAndPingsItAtOnce()
+        Dim f = Start(Settings("127.0.0.9|old", "127.0.0.1|loopback"))
+        f.Button1.PerformClick()
+        Assert.True(f.cfgPanel.Visible)
+        Assert.False(f.Timer1.Enabled)
+        Assert.Equal("127.0.0.9", f.DataGridView1.Rows(0).Cells(0).Value)
+        f.DataGridView1.Rows(0).Selected = True
+        Raise(f.DataGridView1, "OnDoubleClick")
+        f.DataGridView1.CurrentCell = f.DataGridView1.Rows(f.DataGridView1.NewRowIndex).Cells(0)
+        f.DataGridView1.BeginEdit(True)
+        f.DataGridView1.EditingControl.Text = "127.0.0.5"
+        f.Button1.Focus()
+        f.Button1.PerformClick()
+        Dim saved = File.ReadAllText("pingmonster.xml")
+        Assert.DoesNotContain("127.0.0.9", saved)
+        Assert.Equal(2, Regex.Matches(saved, "<hosts").Count)
+        Assert.Contains("<host>127.0.0.5</host>", saved)
+        Assert.Contains("ping 127.0.0.5", f.TextBox1.Text)
+        Assert.True(f.Timer1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub TestButtonsSendTheMailAndCallTheUrl()
+        Dim smtp As New SmtpSink(), http As New HttpSink()
+        Dim ds = Settings()
+        ds.Tables("config").Rows(0)("PORT") = smtp.Port
+        ds.Tables("config").Rows(0)("URL") = http.Url & "test?x=1"
+        Dim f = Start(ds)
+        f.Button1.PerformClick()
+        f.Button5.PerformClick()
+        Assert.Contains("Email sent ok", f.TextBox1.Text)
+        Assert.Contains("Ping error on host 127.0.0.1 - PING MONSTER TEST", Assert.Single(smtp.Mails))
+        f.Button6.PerformClick()
+        Assert.Contains("URL call: " & http.Url & "test?x=1&host=127.0.0.1 - PING MONSTER TEST", f.TextBox1.Text)
+        Assert.Equal("127.0.0.1 - PING MONSTER TEST", Assert.Single(http.Hosts))
+    End Sub
+
+    <Fact>
+    Public Sub SendEmailTestReportsAFailedSendAndSurvivesAnEmptyAddress()
+        Dim ds = Settings()
+        ds.Tables("config").Rows(0)("PORT") = HttpSink.FreePort()
+        Dim f = Start(ds)
+        f.Button1.PerformClick()
+        f.Button5.PerformClick()
+        Assert.Contains("Error on sending email", f.TextBox1.Text)
+        f.TextBox1.Clear()
+        f.EMAIL_FROM.Text = ""
+        f.Button5.PerformClick()
+        Assert.DoesNotContain("Email sent ok", f.TextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub OpenConfigFileOpensTheSettingsFile()
+        Dim stubs = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..", "stubs"))
+        Environment.SetEnvironmentVariable("PATH", stubs & ":" & Environment.GetEnvironmentVariable("PATH"))
+        File.WriteAllText("editor.sh", "#!/bin/sh" & vbLf & "cp ""$1"" " & Folder & "/opened.xml" & vbLf)
+        Environment.SetEnvironmentVariable("EDITOR", "sh " & Path.Combine(Folder, "editor.sh"))
+        Dim f = Start(Settings("127.0.0.1|loopback"))
+        f.Button1.PerformClick()
+        f.Button3.PerformClick()
+        Assert.True(Pump(10, Function() File.Exists("opened.xml")))
+        Pump(0.5)
+        Assert.Contains("<host>127.0.0.1</host>", File.ReadAllText("opened.xml"))
+    End Sub
+
+    <Fact>
+    Public Sub MinimisingGoesToTheTrayAndRestoringKeepsThePool()
+        Dim f = Start(Settings("127.0.0.1|loopback"))
+        f.WindowState = FormWindowState.Minimized
+        Pump(1)
+        Assert.True(f.NotifyIcon1.Visible)
+        Assert.False(f.ShowInTaskbar)
+        Raise(f.NotifyIcon1, "OnDoubleClick")
+        Pump(1)
+        Assert.True(f.ShowInTaskbar)
+        Assert.Equal(FormWindowState.Normal, f.WindowState)
+        Assert.Equal(1, f.DataSet1.Tables(0).Rows.Count)
+        Assert.Equal(1, f.DataSet1.Tables(1).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub HoveringTheGridSetsTheTipOnDeletingRows()
+        Dim f = Start(Settings("127.0.0.1|loopback"))
+        Raise(f.DataGridView1, "OnMouseHover")
+        Assert.StartsWith("TIP: Double-Click on the left to delete row", f.DataGridView1.Rows(0).Cells(0).ToolTipText)
+    End Sub
+
 End Class
