@@ -665,8 +665,6 @@ Public Class Form1
 
         finish()
 
-        NotifyIcon1.Visible = False ' Mono: a tray icon still shown at End throws in its finalizer
-
         End
 
     End Sub
@@ -707,6 +705,8 @@ Public Class Form1
         End With
 
         DataSet1.WriteXml(mXmlFilePath)
+
+        NotifyIcon1.Visible = False ' Mono: a tray icon still shown on quitting throws in its finalizer
 
     End Sub
 
