@@ -107,7 +107,10 @@ Public Class Form1
                 DataSet1.Tables(1).Columns.Add(New DataColumn("LOG"))
                 DataSet1.Tables(1).Rows(0)("LOG") = "False"
                 DataSet1.WriteXml(mXmlFilePath)
+                DataSet1.Clear()
+                DataGridView1.AllowUserToAddRows = False
                 DataSet1.ReadXml(mXmlFilePath)
+                DataGridView1.AllowUserToAddRows = True
             End If
 
 
@@ -122,7 +125,10 @@ Public Class Form1
                 DataSet1.Tables(1).Columns.Add(New DataColumn("BOTHER"))
                 DataSet1.Tables(1).Rows(0)("BOTHER") = "15"
                 DataSet1.WriteXml(mXmlFilePath)
+                DataSet1.Clear()
+                DataGridView1.AllowUserToAddRows = False
                 DataSet1.ReadXml(mXmlFilePath)
+                DataGridView1.AllowUserToAddRows = True
             End If
 
             If IsDBNull(DataSet1.Tables(1).Rows(0)("BOTHER")) Then
@@ -313,6 +319,7 @@ Public Class Form1
                 If Err.Number <> 0 Then
                     erro = True
                 End If
+                Err.Clear()
 
                 If erro Then
 
@@ -369,6 +376,7 @@ Public Class Form1
 
                 Application.DoEvents()
 
+                If Err.Number <> 0 Then TextBox1.AppendText("Error: " & Err.Description & vbNewLine)
                 Err.Clear()
 
             End If
@@ -536,7 +544,7 @@ Public Class Form1
 
         Dim SmtpServer As New SmtpClient(SMTP.Text, PORT.Text) 'adds port to stmp server * REQUIRED
 
-        SmtpServer.Credentials = New Net.NetworkCredential(eMailName, ePassword)  'adds username and password to smtp client
+        SmtpServer.Credentials = New Net.NetworkCredential(USER.Text, ePassword)  'adds username and password to smtp client
         SmtpServer.Host = SMTP.Text              'host to smtp
         SmtpServer.Port = PORT.Text                         'port
         SmtpServer.EnableSsl = IIf(UCase(SSL.Text) = "YES", True, False) 'true = ssl
@@ -553,6 +561,7 @@ Public Class Form1
         End Try
 
         mail.Dispose()
+        SmtpServer.Dispose()
 
     End Sub
 
@@ -607,7 +616,7 @@ Public Class Form1
 
     Sub PostHttp(host As String)
 
-        Dim callUrl As String = URL.Text & "&host=" & host
+        Dim callUrl As String = URL.Text & "&host=" & Uri.EscapeDataString(host)
 
         Dim myClient = New System.Net.WebClient()
         Dim res = myClient.DownloadString(callUrl)
@@ -720,7 +729,7 @@ Public Class Form1
         Try
             PostHttp("127.0.0.1 - PING MONSTER TEST")
         Catch
-
+            TextBox1.AppendText("Error on URL call" & vbNewLine)
         End Try
 
     End Sub

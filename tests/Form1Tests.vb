@@ -135,8 +135,9 @@ Public Class Form1Tests
         f.Button5.PerformClick()
         Assert.Contains("Email sent ok", f.TextBox1.Text)
         Assert.Contains("Ping error on host 127.0.0.1 - PING MONSTER TEST", Assert.Single(smtp.Mails))
+        Assert.Equal("user", Assert.Single(smtp.Users))
         f.Button6.PerformClick()
-        Assert.Contains("URL call: " & http.Url & "test?x=1&host=127.0.0.1 - PING MONSTER TEST", f.TextBox1.Text)
+        Assert.Contains("URL call: " & http.Url & "test?x=1&host=127.0.0.1%20-%20PING%20MONSTER%20TEST", f.TextBox1.Text)
         Assert.Equal("127.0.0.1 - PING MONSTER TEST", Assert.Single(http.Hosts))
     End Sub
 

@@ -68,10 +68,11 @@ Public MustInherit Class FormFixture
 
 End Class
 
-' A loopback SMTP server that keeps each message it is given.
+' A loopback SMTP server that offers AUTH PLAIN and keeps each user name and message it is given.
 Public Class SmtpSink
     Private ReadOnly listener As New TcpListener(IPAddress.Loopback, 0)
     Public ReadOnly Mails As New List(Of String)
+    Public ReadOnly Users As New List(Of String)
     Public ReadOnly Port As Integer
 
     Public Sub New()
@@ -89,7 +90,14 @@ Public Class SmtpSink
                 writer.WriteLine("220 sink")
                 Dim line = reader.ReadLine()
                 While line IsNot Nothing AndAlso Not line.ToUpperInvariant().StartsWith("QUIT")
-                    If line.ToUpperInvariant().StartsWith("DATA") Then
+                    Dim reply = "250 ok"
+                    If line.ToUpperInvariant().StartsWith("EHLO") Then
+                        reply = "250-sink" & vbCrLf & "250 AUTH PLAIN"
+                    ElseIf line.ToUpperInvariant().StartsWith("AUTH PLAIN") Then
+                        If line.Length <= 11 Then writer.WriteLine("334 ") : line = "AUTH PLAIN " & reader.ReadLine()
+                        Users.Add(Encoding.UTF8.GetString(Convert.FromBase64String(line.Substring(11))).Split(ChrW(0))(1))
+                        reply = "235 ok"
+                    ElseIf line.ToUpperInvariant().StartsWith("DATA") Then
                         writer.WriteLine("354 go on")
                         Dim mail As New StringBuilder()
                         line = reader.ReadLine()
@@ -101,7 +109,7 @@ Public Class SmtpSink
                             Mails.Add(mail.ToString())
                         End SyncLock
                     End If
-                    writer.WriteLine("250 ok")
+                    writer.WriteLine(reply)
                     line = reader.ReadLine()
                 End While
                 writer.WriteLine("221 bye")
