@@ -600,7 +600,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub DataGridView1_CellDoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
+    Private Sub DataGridView1_DoubleClick(sender As Object, e As EventArgs) Handles DataGridView1.DoubleClick
 
 
         If DataGridView1.SelectedRows.Count > 0 Then
