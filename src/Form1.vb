@@ -524,7 +524,6 @@ Public Class Form1
     Sub sendMail(host As String)
 
         Dim eMailName As String = EMAIL_FROM.Text
-        Dim eMailName2 As String = EMAIL_FROM.Text
         Dim ePassword As String = PASSWORD.Text
         Dim eMailNameTo As String = EMAIL_TO.Text
         Dim eMailSubj As String = SUBJECT.Text
@@ -619,7 +618,7 @@ Public Class Form1
         Dim callUrl As String = URL.Text & "&host=" & Uri.EscapeDataString(host)
 
         Dim myClient = New System.Net.WebClient()
-        Dim res = myClient.DownloadString(callUrl)
+        myClient.DownloadString(callUrl)
 
         TextBox1.AppendText("URL call: " & callUrl & vbNewLine)
 
